@@ -66,8 +66,11 @@ Namespace TenTec.Windows.iGridLib
 
         Private Function HitCell(ByVal p As Point, ByRef rowIndex As Integer, ByRef colIndex As Integer) As Boolean
             colIndex = p.X \ ColWidth
+            If colIndex >= Cols.Count Then Return False
+            Dim top As Integer = Header.Height
             For rowIndex = 0 To Rows.Count - 1
-                If colIndex < Cols.Count AndAlso CellBounds(rowIndex, colIndex).Contains(p) Then Return True
+                If p.Y >= top AndAlso p.Y < top + Rows(rowIndex).Height Then Return True
+                top += Rows(rowIndex).Height
             Next
             Return False
         End Function
@@ -80,9 +83,10 @@ Namespace TenTec.Windows.iGridLib
                 g.DrawRectangle(SystemPens.ControlDark, hdr.X, hdr.Y, hdr.Width - 1, hdr.Height - 1)
                 TextRenderer.DrawText(g, Cols(c).Text, Font, hdr, ForeColor, TextFormatFlags.VerticalCenter)
             Next
+            Dim top As Integer = Header.Height
             For r As Integer = 0 To Rows.Count - 1
                 For c As Integer = 0 To Cols.Count - 1
-                    Dim cell As Rectangle = CellBounds(r, c)
+                    Dim cell As New Rectangle(c * ColWidth, top, ColWidth, Rows(r).Height)
                     If r = curRow AndAlso RowMode Then g.FillRectangle(SystemBrushes.Highlight, cell)
                     If r = curRow AndAlso c = curCol Then
                         Using b As New SolidBrush(CurCellBackColor)
@@ -93,6 +97,7 @@ Namespace TenTec.Windows.iGridLib
                     g.DrawLine(SystemPens.ControlLight, cell.Left, cell.Bottom - 1, cell.Right - 1, cell.Bottom - 1)
                     If GridLines.Mode <> iGGridLinesMode.Horizontal Then g.DrawLine(SystemPens.ControlLight, cell.Right - 1, cell.Top, cell.Right - 1, cell.Bottom - 1)
                 Next
+                top += Rows(r).Height
             Next
             ControlPaint.DrawBorder(g, ClientRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
         End Sub
