@@ -54,9 +54,9 @@ Partial Class Form1
         Me.iGridContactsCol0ColHdrStyle = New TenTec.Windows.iGridLib.iGColHdrStyle(True)
         Me.iGridSalesSessions = New TenTec.Windows.iGridLib.iGrid()
         Me.iGridContacts = New TenTec.Windows.iGridLib.iGrid()
-        Me.IGrid2DefaultCellStyle = New TenTec.Windows.iGridLib.iGCellStyle(True)
-        Me.IGrid2DefaultColHdrStyle = New TenTec.Windows.iGridLib.iGColHdrStyle(True)
-        Me.IGrid2RowTextColCellStyle = New TenTec.Windows.iGridLib.iGCellStyle(True)
+        Me.iGridContactsDefaultCellStyle = New TenTec.Windows.iGridLib.iGCellStyle(True)
+        Me.iGridContactsDefaultColHdrStyle = New TenTec.Windows.iGridLib.iGColHdrStyle(True)
+        Me.iGridContactsRowTextColCellStyle = New TenTec.Windows.iGridLib.iGCellStyle(True)
         Me.IGDropDownList1 = New TenTec.Windows.iGridLib.iGDropDownList()
         CType(Me.iGridSalesSessions, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.iGridContacts, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -121,13 +121,13 @@ Partial Class Form1
         'iGridContacts
         '
         Me.iGridContacts.Cols.AddRange(New TenTec.Windows.iGridLib.iGColPattern() {iGridContactsCol0Pattern1})
-        Me.iGridContacts.DefaultCol.CellStyle = Me.IGrid2DefaultCellStyle
-        Me.iGridContacts.DefaultCol.ColHdrStyle = Me.IGrid2DefaultColHdrStyle
+        Me.iGridContacts.DefaultCol.CellStyle = Me.iGridContactsDefaultCellStyle
+        Me.iGridContacts.DefaultCol.ColHdrStyle = Me.iGridContactsDefaultColHdrStyle
         Me.iGridContacts.Header.Height = 19
         Me.iGridContacts.Location = New System.Drawing.Point(266, 12)
         Me.iGridContacts.Name = "iGridContacts"
         Me.iGridContacts.Rows.AddRange(New TenTec.Windows.iGridLib.iGRowPattern() {iGridContactsRowPattern2}, New TenTec.Windows.iGridLib.iGCellPattern() {iGridContactsCellPattern1, iGridContactsCellPattern2})
-        Me.iGridContacts.RowTextCol.CellStyle = Me.IGrid2RowTextColCellStyle
+        Me.iGridContacts.RowTextCol.CellStyle = Me.iGridContactsRowTextColCellStyle
         Me.iGridContacts.SingleClickEdit = True
         Me.iGridContacts.Size = New System.Drawing.Size(216, 200)
         Me.iGridContacts.TabIndex = 1
@@ -150,9 +150,9 @@ Partial Class Form1
     End Sub
     Friend WithEvents iGridSalesSessions As TenTec.Windows.iGridLib.iGrid
     Friend WithEvents iGridContacts As TenTec.Windows.iGridLib.iGrid
-    Friend WithEvents IGrid2DefaultCellStyle As TenTec.Windows.iGridLib.iGCellStyle
-    Friend WithEvents IGrid2DefaultColHdrStyle As TenTec.Windows.iGridLib.iGColHdrStyle
-    Friend WithEvents IGrid2RowTextColCellStyle As TenTec.Windows.iGridLib.iGCellStyle
+    Friend WithEvents iGridContactsDefaultCellStyle As TenTec.Windows.iGridLib.iGCellStyle
+    Friend WithEvents iGridContactsDefaultColHdrStyle As TenTec.Windows.iGridLib.iGColHdrStyle
+    Friend WithEvents iGridContactsRowTextColCellStyle As TenTec.Windows.iGridLib.iGCellStyle
     Friend WithEvents iGridSalesSessionsCol0CellStyle As TenTec.Windows.iGridLib.iGCellStyle
     Friend WithEvents iGridSalesSessionsCol0ColHdrStyle As TenTec.Windows.iGridLib.iGColHdrStyle
     Friend WithEvents iGridSalesSessionsCol1CellStyle As TenTec.Windows.iGridLib.iGCellStyle
