@@ -41,7 +41,7 @@ Partial Class Form1
         Dim iGridSalesSessionsCellPattern11 As TenTec.Windows.iGridLib.iGCellPattern = New TenTec.Windows.iGridLib.iGCellPattern()
         Dim iGridSalesSessionsCellPattern12 As TenTec.Windows.iGridLib.iGCellPattern = New TenTec.Windows.iGridLib.iGCellPattern()
         Dim iGridContactsCol0Pattern1 As TenTec.Windows.iGridLib.iGColPattern = New TenTec.Windows.iGridLib.iGColPattern()
-        Dim iGridContactsRowPattern2 As TenTec.Windows.iGridLib.iGRowPattern = New TenTec.Windows.iGridLib.iGRowPattern()
+        Dim iGridContactsRowPattern1 As TenTec.Windows.iGridLib.iGRowPattern = New TenTec.Windows.iGridLib.iGRowPattern()
         Dim iGridContactsCellPattern1 As TenTec.Windows.iGridLib.iGCellPattern = New TenTec.Windows.iGridLib.iGCellPattern()
         Dim iGridContactsCellPattern2 As TenTec.Windows.iGridLib.iGCellPattern = New TenTec.Windows.iGridLib.iGCellPattern()
         Me.iGridSalesSessionsCol0CellStyle = New TenTec.Windows.iGridLib.iGCellStyle(True)
@@ -126,7 +126,7 @@ Partial Class Form1
         Me.iGridContacts.Header.Height = 19
         Me.iGridContacts.Location = New System.Drawing.Point(266, 12)
         Me.iGridContacts.Name = "iGridContacts"
-        Me.iGridContacts.Rows.AddRange(New TenTec.Windows.iGridLib.iGRowPattern() {iGridContactsRowPattern2}, New TenTec.Windows.iGridLib.iGCellPattern() {iGridContactsCellPattern1, iGridContactsCellPattern2})
+        Me.iGridContacts.Rows.AddRange(New TenTec.Windows.iGridLib.iGRowPattern() {iGridContactsRowPattern1}, New TenTec.Windows.iGridLib.iGCellPattern() {iGridContactsCellPattern1, iGridContactsCellPattern2})
         Me.iGridContacts.RowTextCol.CellStyle = Me.iGridContactsRowTextColCellStyle
         Me.iGridContacts.SingleClickEdit = True
         Me.iGridContacts.Size = New System.Drawing.Size(216, 200)
